@@ -3,16 +3,19 @@ Public Class frmTimerProgram
     Dim Sound As Boolean = False 'indicates whether or not the timer has sound
     Dim Minutes As Integer = 0
     Dim Hours As Integer = 0
+    Dim Clock As New Stopwatch 'measures the real running time, as the timer's ticks can come late or be skipped
     Private Sub btnStartStop_Click(sender As Object, e As EventArgs) Handles btnStartStop.Click
         'this subroutine starts the timer
         If tmrStopwatch.Enabled = False Then 'starts the timer
             tmrStopwatch.Enabled = True
+            Clock.Start()
             btnStartStop.Text = "Stop" 'changes the button text
             mnuExit.Enabled = False 'you can't exit while its running
             btnLap.Enabled = True
             btnResetTimer.Visible = False 'hides the reset button
         Else
             tmrStopwatch.Enabled = False
+            Clock.Stop()
             btnStartStop.Text = "Start"
             mnuExit.Enabled = True
             btnLap.Enabled = False
@@ -36,26 +39,28 @@ Public Class frmTimerProgram
     End Sub
 
     ''' <summary>
-    ''' Each tick adds one tenth, matching the timer's default 100 ms interval. Rounding to one
-    ''' decimal stops drift such as 0.1 + 0.2 giving 0.30000000000000004.
+    ''' Each tick shows the time that Clock has run, down to the tenth, so late or skipped ticks
+    ''' don't slow the display.
     ''' </summary>
     Private Sub tmrStopwatch_Tick(sender As Object, e As EventArgs) Handles tmrStopwatch.Tick
-        'increments the time
-        Seconds = Math.Round(Seconds + 0.1, 1)
-        ' After 59.9 the rounded value is exactly 60.0, so it becomes 0 and a minute is added.
-        If Seconds > 59.9 Then 'makes sure that the time is valid
+        'increments the time: the tenths that Clock has run, less the minutes and hours counted
+        Dim LastSecond As Integer = Int(Seconds)
+        Seconds = (Clock.ElapsedMilliseconds \ 100 - (Hours * 60 + Minutes) * 600) / 10
+        ' From 60.0 on, a minute is added and the seconds go on from what is left over; a late tick
+        ' can pass several minutes.
+        Do While Seconds > 59.9 'makes sure that the time is valid
             Minutes = Minutes + 1
-            Seconds = 0
-        End If
-        If Minutes = 60 Then
+            Seconds = Seconds - 60
+        Loop
+        Do While Minutes >= 60
             Hours = Hours + 1
-            Minutes = 0
-        End If
+            Minutes = Minutes - 60
+        Loop
         'the display in the text box
         lblTime.Text = Format(Hours, "00:") + Format(Minutes, "00:") + Format(Seconds, "00.0")
         'the beep for every second
-        If Sound And Int(Seconds * 10) Mod 10 = 0 Then
-            ' Sounds on ticks whose tenths digit is zero, including 0.0 after a minute rollover.
+        If Sound And Int(Seconds) <> LastSecond Then
+            ' Sounds on the first tick of each new whole second, including 0.0 after a minute rollover.
             ' Background play keeps the tick from waiting.
             My.Computer.Audio.Play(My.Resources.ding, AudioPlayMode.Background)
         End If
@@ -66,6 +71,7 @@ Public Class frmTimerProgram
         Hours = 0
         Minutes = 0
         Seconds = 0
+        Clock.Reset()
         lblTime.Text = "00:00:00.0"
         lblLap.Text = ""
     End Sub

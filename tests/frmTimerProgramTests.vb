@@ -14,6 +14,13 @@ Public Class frmTimerProgramTests
         Next
     End Sub
 
+    ' Moves the form's Clock on by the given seconds, as if they had passed (Mono's Stopwatch keeps its time in "elapsed").
+    Private Shared Sub Pass(form As frmTimerProgram, seconds As Double)
+        Dim clock As Object = GetType(frmTimerProgram).GetField("Clock", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)
+        Dim elapsed As FieldInfo = GetType(Stopwatch).GetField("elapsed", BindingFlags.Instance Or BindingFlags.NonPublic)
+        elapsed.SetValue(clock, elapsed.GetValue(clock) + CLng(seconds * Stopwatch.Frequency))
+    End Sub
+
     <Fact>
     Public Sub StartStop_RunsTheTimerAndSwapsTheControls()
         Using form As frmTimerProgram = ShownForm()
@@ -34,15 +41,30 @@ Public Class frmTimerProgramTests
     End Sub
 
     <Fact>
-    Public Sub Counting_AddsTenthsAndRollsOverMinutesAndHours()
+    Public Sub Counting_ShowsTheRealTimeAndRollsOverMinutesAndHours()
         Using form As frmTimerProgram = ShownForm()
-            Tick(form, 3)
+            Dim realTime As Stopwatch = Stopwatch.StartNew()
+            form.btnStartStop.PerformClick()
+            Threading.Thread.Sleep(1000)
+            Tick(form, 1)
+            Assert.InRange(TimeSpan.Parse(form.lblTime.Text).TotalSeconds, 0.9, realTime.Elapsed.TotalSeconds)
+            form.btnStartStop.PerformClick()
+            form.btnResetTimer.PerformClick()
+
+            Pass(form, 0.35)
+            Tick(form, 1)
             Assert.Equal("00:00:00.3", form.lblTime.Text)
-            Tick(form, 596)
+            Pass(form, 59.6)
+            Tick(form, 1)
             Assert.Equal("00:00:59.9", form.lblTime.Text)
+            Pass(form, 0.1)
             Tick(form, 1)
             Assert.Equal("00:01:00.0", form.lblTime.Text)
-            Tick(form, 35400)
+            Pass(form, 60.3)
+            Tick(form, 1)
+            Assert.Equal("00:02:00.3", form.lblTime.Text)
+            Pass(form, 3479.7)
+            Tick(form, 1)
             Assert.Equal("01:00:00.0", form.lblTime.Text)
         End Using
     End Sub
@@ -51,11 +73,14 @@ Public Class frmTimerProgramTests
     Public Sub Lap_ShowsTheTimeWhileTheStopwatchRunsOn()
         Using form As frmTimerProgram = ShownForm()
             form.btnStartStop.PerformClick()
-            Tick(form, 25)
+            Pass(form, 2.5)
+            Tick(form, 1)
+            Dim atLap As String = form.lblTime.Text
             form.btnLap.PerformClick()
-            Tick(form, 5)
-            Assert.Equal("00:00:02.5", form.lblLap.Text)
-            Assert.Equal("00:00:03.0", form.lblTime.Text)
+            Pass(form, 0.5)
+            Tick(form, 1)
+            Assert.Equal(atLap, form.lblLap.Text)
+            Assert.NotEqual(atLap, form.lblTime.Text)
             Assert.True(form.tmrStopwatch.Enabled)
         End Using
     End Sub
@@ -64,12 +89,14 @@ Public Class frmTimerProgramTests
     Public Sub ResetTimer_ClearsTheTimeAndTheLap()
         Using form As frmTimerProgram = ShownForm()
             form.btnStartStop.PerformClick()
-            Tick(form, 612)
+            Pass(form, 61.2)
+            Tick(form, 1)
             form.btnLap.PerformClick()
             form.btnStartStop.PerformClick()
             form.btnResetTimer.PerformClick()
             Assert.Equal("00:00:00.0", form.lblTime.Text)
             Assert.Equal("", form.lblLap.Text)
+            Pass(form, 0.1)
             Tick(form, 1)
             Assert.Equal("00:00:00.1", form.lblTime.Text)
         End Using
@@ -79,7 +106,8 @@ Public Class frmTimerProgramTests
     Public Sub Beep_PlaysDingOnEachWholeSecond()
         Using form As frmTimerProgram = ShownForm()
             form.mnuBeep.PerformClick()
-            Tick(form, 10)
+            Pass(form, 1)
+            Tick(form, 1)
             Assert.Equal("00:00:01.0", form.lblTime.Text)
         End Using
     End Sub

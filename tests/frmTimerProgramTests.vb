@@ -6,19 +6,14 @@ Public Class frmTimerProgramTests
         Return form
     End Function
 
-    ' Raises the Tick of the form's own tmrStopwatch, as its 100 ms interval would.
-    Private Shared Sub Tick(form As frmTimerProgram, times As Integer)
-        Dim onTick As MethodInfo = GetType(Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic)
-        For i As Integer = 1 To times
-            onTick.Invoke(form.tmrStopwatch, New Object() {EventArgs.Empty})
-        Next
-    End Sub
-
-    ' Moves the form's Clock on by the given seconds, as if they had passed (Mono's Stopwatch keeps its time in "elapsed").
-    Private Shared Sub Pass(form As frmTimerProgram, seconds As Double)
+    ' Moves the form's Clock on by the given seconds, as if they had passed (Mono's Stopwatch keeps its time
+    ' in "elapsed"), then raises the Tick of the form's own tmrStopwatch, as its 100 ms interval would.
+    Private Shared Sub TickAfter(form As frmTimerProgram, seconds As Double)
         Dim clock As Object = GetType(frmTimerProgram).GetField("Clock", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)
         Dim elapsed As FieldInfo = GetType(Stopwatch).GetField("elapsed", BindingFlags.Instance Or BindingFlags.NonPublic)
         elapsed.SetValue(clock, elapsed.GetValue(clock) + CLng(seconds * Stopwatch.Frequency))
+        Dim onTick As MethodInfo = GetType(Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic)
+        onTick.Invoke(form.tmrStopwatch, New Object() {EventArgs.Empty})
     End Sub
 
     <Fact>
@@ -46,25 +41,20 @@ Public Class frmTimerProgramTests
             Dim realTime As Stopwatch = Stopwatch.StartNew()
             form.btnStartStop.PerformClick()
             Threading.Thread.Sleep(1000)
-            Tick(form, 1)
+            TickAfter(form, 0)
             Assert.InRange(TimeSpan.Parse(form.lblTime.Text).TotalSeconds, 0.9, realTime.Elapsed.TotalSeconds)
             form.btnStartStop.PerformClick()
             form.btnResetTimer.PerformClick()
 
-            Pass(form, 0.35)
-            Tick(form, 1)
+            TickAfter(form, 0.35)
             Assert.Equal("00:00:00.3", form.lblTime.Text)
-            Pass(form, 59.6)
-            Tick(form, 1)
+            TickAfter(form, 59.6)
             Assert.Equal("00:00:59.9", form.lblTime.Text)
-            Pass(form, 0.1)
-            Tick(form, 1)
+            TickAfter(form, 0.1)
             Assert.Equal("00:01:00.0", form.lblTime.Text)
-            Pass(form, 60.3)
-            Tick(form, 1)
+            TickAfter(form, 60.3)
             Assert.Equal("00:02:00.3", form.lblTime.Text)
-            Pass(form, 3479.7)
-            Tick(form, 1)
+            TickAfter(form, 3479.7)
             Assert.Equal("01:00:00.0", form.lblTime.Text)
         End Using
     End Sub
@@ -73,12 +63,10 @@ Public Class frmTimerProgramTests
     Public Sub Lap_ShowsTheTimeWhileTheStopwatchRunsOn()
         Using form As frmTimerProgram = ShownForm()
             form.btnStartStop.PerformClick()
-            Pass(form, 2.5)
-            Tick(form, 1)
+            TickAfter(form, 2.5)
             Dim atLap As String = form.lblTime.Text
             form.btnLap.PerformClick()
-            Pass(form, 0.5)
-            Tick(form, 1)
+            TickAfter(form, 0.5)
             Assert.Equal(atLap, form.lblLap.Text)
             Assert.NotEqual(atLap, form.lblTime.Text)
             Assert.True(form.tmrStopwatch.Enabled)
@@ -89,15 +77,13 @@ Public Class frmTimerProgramTests
     Public Sub ResetTimer_ClearsTheTimeAndTheLap()
         Using form As frmTimerProgram = ShownForm()
             form.btnStartStop.PerformClick()
-            Pass(form, 61.2)
-            Tick(form, 1)
+            TickAfter(form, 61.2)
             form.btnLap.PerformClick()
             form.btnStartStop.PerformClick()
             form.btnResetTimer.PerformClick()
             Assert.Equal("00:00:00.0", form.lblTime.Text)
             Assert.Equal("", form.lblLap.Text)
-            Pass(form, 0.1)
-            Tick(form, 1)
+            TickAfter(form, 0.1)
             Assert.Equal("00:00:00.1", form.lblTime.Text)
         End Using
     End Sub
@@ -106,8 +92,7 @@ Public Class frmTimerProgramTests
     Public Sub Beep_PlaysDingOnEachWholeSecond()
         Using form As frmTimerProgram = ShownForm()
             form.mnuBeep.PerformClick()
-            Pass(form, 1)
-            Tick(form, 1)
+            TickAfter(form, 1)
             Assert.Equal("00:00:01.0", form.lblTime.Text)
         End Using
     End Sub
